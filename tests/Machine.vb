@@ -1,0 +1,33 @@
+Imports System.Reflection
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Each test works in a fresh folder that stands for the PC: Mono takes a Windows path such as
+''' C:\HDService\Bin\DeployImage.ID as one file name in the working folder.
+''' </summary>
+Friend Module Machine
+
+    Friend Function NewForm(deployImageID As String) As Global.RoboTech.Robotech
+
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "robotech-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(folder)
+        Directory.SetCurrentDirectory(folder)
+        File.WriteAllText("C:\HDService\Bin\DeployImage.ID", deployImageID)
+
+        Return New Global.RoboTech.Robotech()
+
+    End Function
+
+    ''' <summary>Runs one of the form's Private steps, as Robotech_Load does.</summary>
+    Friend Sub RunStep(form As Global.RoboTech.Robotech, name As String)
+
+        Try
+            GetType(Global.RoboTech.Robotech).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(form, Nothing)
+        Catch ex As TargetInvocationException
+            Throw ex.InnerException
+        End Try
+
+    End Sub
+
+End Module
