@@ -19,6 +19,16 @@ Friend Module Machine
 
     End Function
 
+    Friend ReadOnly StubsFolder As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "stubs"))
+
+    ''' <summary>Puts the stand-in for Windows' cmd.exe first on PATH, as stubs/start does.</summary>
+    Friend Sub UseWindowsStandIn()
+
+        Dim path As String = Environment.GetEnvironmentVariable("PATH")
+        If Not path.StartsWith(StubsFolder) Then Environment.SetEnvironmentVariable("PATH", StubsFolder & ":" & path)
+
+    End Sub
+
     ''' <summary>Runs one of the form's Private steps, as Robotech_Load does.</summary>
     Friend Sub RunStep(form As Global.RoboTech.Robotech, name As String)
 
