@@ -29,6 +29,8 @@ Public Class Robotech
         Call CreateDIRSandSHARES()
         Call ExecuteHDstandRBT()
         Call MergeHDstandREG()
+        Call RoboTooStartup()
+        Call KillRoboRegRun()
 
         Call CreateRoboDoneCMD()
         Call EXERoboDoneCMD()

@@ -8,6 +8,8 @@ Imports System.Reflection
 ''' </summary>
 Friend Module Machine
 
+    Friend ReadOnly StubsFolder As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "stubs"))
+
     Friend Function NewForm(deployImageID As String) As Global.RoboTech.Robotech
 
         Dim folder As String = Path.Combine(Path.GetTempPath(), "robotech-" & Guid.NewGuid().ToString("N"))
@@ -19,13 +21,16 @@ Friend Module Machine
 
     End Function
 
-    Friend ReadOnly StubsFolder As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", "stubs"))
-
-    ''' <summary>Puts the stand-in for Windows' cmd.exe first on PATH, as stubs/start does.</summary>
+    ''' <summary>
+    ''' Puts the stand-in for Windows' cmd.exe first on PATH and links the script that Mono starts
+    ''' as /HDService/Bin/RoboRegRun.cmd to it, as stubs/start does.
+    ''' </summary>
     Friend Sub UseWindowsStandIn()
 
         Dim path As String = Environment.GetEnvironmentVariable("PATH")
         If Not path.StartsWith(StubsFolder) Then Environment.SetEnvironmentVariable("PATH", StubsFolder & ":" & path)
+        Directory.CreateDirectory("/HDService/Bin")
+        Diagnostics.Process.Start("ln", "-sf " & StubsFolder & "/CMD.EXE /HDService/Bin/RoboRegRun.cmd").WaitForExit()
 
     End Sub
 

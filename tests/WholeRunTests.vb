@@ -2,8 +2,27 @@ Imports System.Diagnostics
 
 Public Class WholeRunTests
 
+    ''' <summary>
+    ''' Reads the RoboToo RunOnce value in a new application domain: Mono keeps a domain's registry
+    ''' keys as that domain first read them, and the program writes the value from its own process.
+    ''' </summary>
+    Private Shared Function RoboTooRunOnce() As Object
+
+        Dim domain = AppDomain.CreateDomain("registry", Nothing, AppDomain.CurrentDomain.SetupInformation)
+        domain.DoCallBack(Sub() AppDomain.CurrentDomain.SetData("RoboToo", My.Computer.Registry.GetValue(
+                              "HKEY_LOCAL_MACHINE\Software\Microsoft\Windows\CurrentVersion\RunOnce", "Ixrolor RoboToo", Nothing)))
+        Return domain.GetData("RoboToo")
+
+    End Function
+
     <Fact>
     Public Sub StartRunsEveryStepOnTheExampleMachine()
+
+        Using runOnce = My.Computer.Registry.LocalMachine.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\RunOnce")
+            runOnce.DeleteValue("Ixrolor RoboToo", False)
+            runOnce.Flush()
+        End Using
+        Assert.Null(RoboTooRunOnce())
 
         Dim start As New ProcessStartInfo("bash", "start") With {.WorkingDirectory = StubsFolder, .UseShellExecute = False, .RedirectStandardOutput = True}
         Dim work As String
@@ -26,7 +45,12 @@ Public Class WholeRunTests
         Assert.Contains("net user Student /add", log)
         Assert.Contains("wmic.exe useraccount where name=""Student"" set PasswordExpires=False", log)
         Assert.Equal("shutdown /l: logged off", log.Last())
-        Assert.Contains("""Room""=""B12""", File.ReadAllText(Path.Combine(work, "registry.reg")))
+
+        Dim registry = File.ReadAllText(Path.Combine(work, "registry.reg"))
+        Assert.Contains("""Room""=""B12""", registry)
+        Assert.DoesNotContain("UnattendRun", registry)
+        Assert.Contains("""SecurityHealth""", registry)
+        Assert.Equal("C:\HDService\Bin\RoboToo.exe", RoboTooRunOnce())
 
         Assert.Equal({"C:\HDService\Bin\DeployImage.ID", "C:\HDService\Bin\RoboDone.cmd", "E:\Data\Projects", "E:\Data\Users", "E:\Vault", "registry.reg", "windows.log"},
                      Directory.GetFileSystemEntries(work).Select(Function(entry) Path.GetFileName(entry)).OrderBy(Function(name) name, StringComparer.Ordinal))
