@@ -8,26 +8,32 @@ Public Class CreateDPscriptTests
         form.lbPD.Text = systemDisk
         RunStep(form, "CreateDPscript")
 
-        Return File.ReadAllLines("C:\HDService\Bin\PartForLab.TXT").Where(Function(line) line.StartsWith("Select disk")).ToArray()
+        Return File.ReadAllLines("C:\HDService\Bin\PartForLab.TXT")
+
+    End Function
+
+    Private Shared Function SelectedDisks(systemDisk As String, deployImageID As String) As String()
+
+        Return PartitionScript(systemDisk, deployImageID).Where(Function(line) line.StartsWith("Select disk")).ToArray()
 
     End Function
 
     <Fact>
     Public Sub PlacesEachVolumeOnTheNextDiskPassingTheSystemDisk()
 
-        Assert.Equal({"Select disk 1", "Select disk 2", "Select disk 3"}, PartitionScript("0", "Image
+        Assert.Equal({"Select disk 1", "Select disk 2", "Select disk 3"}, SelectedDisks("0", "Image
 DRIVESCHEME = C D E F"))
 
         ' The example in CreateDPscript's comment.
-        Assert.Equal({"Select disk 0", "Select disk 1", "Select disk 3"}, PartitionScript("2", "Image
+        Assert.Equal({"Select disk 0", "Select disk 1", "Select disk 3"}, SelectedDisks("2", "Image
 DRIVESCHEME = C D E F"))
 
         ' Letters with no space between them share a disk; after C they share the system disk.
-        Assert.Equal({"Select disk 0", "Select disk 1", "Select disk 1"}, PartitionScript("0", "Image
+        Assert.Equal({"Select disk 0", "Select disk 1", "Select disk 1"}, SelectedDisks("0", "Image
 DRIVESCHEME = CD EF"))
 
         ' A letter outside D to L adds nothing and keeps the disk.
-        Assert.Equal({"Select disk 1", "Select disk 1"}, PartitionScript("0", "Image
+        Assert.Equal({"Select disk 1", "Select disk 1"}, SelectedDisks("0", "Image
 DRIVESCHEME = C DXE"))
 
     End Sub
@@ -35,43 +41,30 @@ DRIVESCHEME = C DXE"))
     <Fact>
     Public Sub ConvertsToGptTheDisksThatGPTDATAVOLNames()
 
-        Dim form = NewForm("Image
+        Assert.Equal(2, PartitionScript("0", "Image
 DRIVESCHEME = C D E
-GPTDATAVOL = ALL")
-        RunStep(form, "ParseDepID")
-        RunStep(form, "CreateDPscript")
-        Assert.Equal(2, File.ReadAllLines("C:\HDService\Bin\PartForLab.TXT").Count(Function(line) line = "convert gpt noerr"))
+GPTDATAVOL = ALL").Count(Function(line) line = "convert gpt noerr"))
 
-        form = NewForm("Image
+        Dim lines = PartitionScript("0", "Image
 DRIVESCHEME = C D E
 GPTDATAVOL = E")
-        RunStep(form, "ParseDepID")
-        RunStep(form, "CreateDPscript")
-        Dim lines = File.ReadAllLines("C:\HDService\Bin\PartForLab.TXT")
         Assert.Equal("convert gpt noerr", lines(Array.IndexOf(lines, "Select disk 2") + 1))
         Assert.Equal(1, lines.Count(Function(line) line = "convert gpt noerr"))
 
-        form = NewForm("Win7 Image
-DRIVESCHEME = C D E")
-        RunStep(form, "ParseDepID")
-        RunStep(form, "CreateDPscript")
-        Assert.DoesNotContain("convert gpt noerr", File.ReadAllLines("C:\HDService\Bin\PartForLab.TXT"))
+        Assert.DoesNotContain("convert gpt noerr", PartitionScript("0", "Win7 Image
+DRIVESCHEME = C D E"))
 
     End Sub
 
     <Fact>
     Public Sub GivesASizeOnlyWhereOneIsSet()
 
-        Dim form = NewForm("Image
-DRIVESCHEME = C D E
-E-SIZE = 500
-E-LABEL = Data")
-        RunStep(form, "ParseDepID")
-        RunStep(form, "CreateDPscript")
-
         Assert.Equal({"Select disk 1", "convert gpt noerr", "create part pri noerr", "FORMAT FS=NTFS LABEL=Temp_D QUICK", "assign letter d noerr",
                       "Select disk 2", "convert gpt noerr", "create part pri size=500 noerr", "FORMAT FS=NTFS LABEL=Data QUICK", "assign letter e noerr"},
-                     File.ReadAllLines("C:\HDService\Bin\PartForLab.TXT"))
+                     PartitionScript("0", "Image
+DRIVESCHEME = C D E
+E-SIZE = 500
+E-LABEL = Data"))
 
     End Sub
 
