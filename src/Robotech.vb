@@ -682,7 +682,7 @@ Public Class Robotech
 
                         End If
 
-                        objWriter.WriteLine("FORMAT FS=NTFS LABEL=" & lbDVOL.Text & " QUICK")
+                        objWriter.WriteLine("FORMAT FS=NTFS LABEL=""" & lbDVOL.Text & """ QUICK")
                         objWriter.WriteLine("assign letter d noerr")
 
                     Case "E"
@@ -703,7 +703,7 @@ Public Class Robotech
 
                         End If
 
-                        objWriter.WriteLine("FORMAT FS=NTFS LABEL=" & lbEVOL.Text & " QUICK")
+                        objWriter.WriteLine("FORMAT FS=NTFS LABEL=""" & lbEVOL.Text & """ QUICK")
                         objWriter.WriteLine("assign letter e noerr")
 
                     Case "F"
@@ -724,7 +724,7 @@ Public Class Robotech
 
                         End If
 
-                        objWriter.WriteLine("FORMAT FS=NTFS LABEL=" & lbFVOL.Text & " QUICK")
+                        objWriter.WriteLine("FORMAT FS=NTFS LABEL=""" & lbFVOL.Text & """ QUICK")
                         objWriter.WriteLine("assign letter f noerr")
 
                     Case "G"
@@ -745,7 +745,7 @@ Public Class Robotech
 
                         End If
 
-                        objWriter.WriteLine("FORMAT FS=NTFS LABEL=" & lbGVOL.Text & " QUICK")
+                        objWriter.WriteLine("FORMAT FS=NTFS LABEL=""" & lbGVOL.Text & """ QUICK")
                         objWriter.WriteLine("assign letter g noerr")
 
                     Case "H"
@@ -766,7 +766,7 @@ Public Class Robotech
 
                         End If
 
-                        objWriter.WriteLine("FORMAT FS=NTFS LABEL=" & lbHVOL.Text & " QUICK")
+                        objWriter.WriteLine("FORMAT FS=NTFS LABEL=""" & lbHVOL.Text & """ QUICK")
                         objWriter.WriteLine("assign letter h noerr")
 
                     Case "I"
@@ -787,7 +787,7 @@ Public Class Robotech
 
                         End If
 
-                        objWriter.WriteLine("FORMAT FS=NTFS LABEL=" & lbIVOL.Text & " QUICK")
+                        objWriter.WriteLine("FORMAT FS=NTFS LABEL=""" & lbIVOL.Text & """ QUICK")
                         objWriter.WriteLine("assign letter i noerr")
 
                     Case "J"
@@ -808,7 +808,7 @@ Public Class Robotech
 
                         End If
 
-                        objWriter.WriteLine("FORMAT FS=NTFS LABEL=" & lbJVOL.Text & " QUICK")
+                        objWriter.WriteLine("FORMAT FS=NTFS LABEL=""" & lbJVOL.Text & """ QUICK")
                         objWriter.WriteLine("assign letter j noerr")
 
                     Case "K"
@@ -829,7 +829,7 @@ Public Class Robotech
 
                         End If
 
-                        objWriter.WriteLine("FORMAT FS=NTFS LABEL=" & lbKVOL.Text & " QUICK")
+                        objWriter.WriteLine("FORMAT FS=NTFS LABEL=""" & lbKVOL.Text & """ QUICK")
                         objWriter.WriteLine("assign letter k noerr")
 
                     Case "L"
@@ -850,7 +850,7 @@ Public Class Robotech
 
                         End If
 
-                        objWriter.WriteLine("FORMAT FS=NTFS LABEL=" & lbLVOL.Text & " QUICK")
+                        objWriter.WriteLine("FORMAT FS=NTFS LABEL=""" & lbLVOL.Text & """ QUICK")
                         objWriter.WriteLine("assign letter l noerr")
 
                 End Select
@@ -1017,7 +1017,7 @@ Public Class Robotech
                 position = 1 + InStrRev(lbUS1.Text, "\", -1, CompareMethod.Binary)
                 netshare = Trim(Mid(lbUS1.Text, position)) & "="
 
-                objWriter.WriteLine("Net Share " & netshare & lbUS1.Text & " /grant:everyone,Full /unlimited")
+                objWriter.WriteLine("Net Share """ & netshare & lbUS1.Text & """ /grant:everyone,Full /unlimited")
 
             End If
 
@@ -1027,7 +1027,7 @@ Public Class Robotech
                 position = 1 + InStrRev(lbUS2.Text, "\", -1, CompareMethod.Binary)
                 netshare = Trim(Mid(lbUS2.Text, position)) & "="
 
-                objWriter.WriteLine("Net Share " & netshare & lbUS2.Text & " /grant:everyone,Full /unlimited")
+                objWriter.WriteLine("Net Share """ & netshare & lbUS2.Text & """ /grant:everyone,Full /unlimited")
 
             End If
 
@@ -1037,7 +1037,7 @@ Public Class Robotech
                 position = 1 + InStrRev(lbUS3.Text, "\", -1, CompareMethod.Binary)
                 netshare = Trim(Mid(lbUS3.Text, position)) & "="
 
-                objWriter.WriteLine("Net Share " & netshare & lbUS3.Text & " /grant:everyone,Full /unlimited")
+                objWriter.WriteLine("Net Share """ & netshare & lbUS3.Text & """ /grant:everyone,Full /unlimited")
 
             End If
 

@@ -59,12 +59,21 @@ DRIVESCHEME = C D E"))
     <Fact>
     Public Sub GivesASizeOnlyWhereOneIsSet()
 
-        Assert.Equal({"Select disk 1", "convert gpt noerr", "create part pri noerr", "FORMAT FS=NTFS LABEL=Temp_D QUICK", "assign letter d noerr",
-                      "Select disk 2", "convert gpt noerr", "create part pri size=500 noerr", "FORMAT FS=NTFS LABEL=Data QUICK", "assign letter e noerr"},
+        Assert.Equal({"Select disk 1", "convert gpt noerr", "create part pri noerr", "FORMAT FS=NTFS LABEL=""Temp_D"" QUICK", "assign letter d noerr",
+                      "Select disk 2", "convert gpt noerr", "create part pri size=500 noerr", "FORMAT FS=NTFS LABEL=""Data"" QUICK", "assign letter e noerr"},
                      PartitionScript("0", "Image
 DRIVESCHEME = C D E
 E-SIZE = 500
 E-LABEL = Data"))
+
+    End Sub
+
+    <Fact>
+    Public Sub QuotesALabelThatHoldsASpace()
+
+        Assert.Contains("FORMAT FS=NTFS LABEL=""Lab Data"" QUICK", PartitionScript("0", "Image
+DRIVESCHEME = C D
+D-LABEL = Lab Data"))
 
     End Sub
 

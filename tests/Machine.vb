@@ -22,15 +22,17 @@ Friend Module Machine
     End Function
 
     ''' <summary>
-    ''' Puts the stand-in for Windows' cmd.exe first on PATH and links the script that Mono starts
-    ''' as /HDService/Bin/RoboRegRun.cmd to it, as stubs/start does.
+    ''' Puts the stand-in for Windows' cmd.exe first on PATH and links the scripts that Mono starts
+    ''' as /HDService/Bin/NAME to it, as stubs/start does.
     ''' </summary>
     Friend Sub UseWindowsStandIn()
 
         Dim path As String = Environment.GetEnvironmentVariable("PATH")
         If Not path.StartsWith(StubsFolder) Then Environment.SetEnvironmentVariable("PATH", StubsFolder & ":" & path)
         Directory.CreateDirectory("/HDService/Bin")
-        Diagnostics.Process.Start("ln", "-sf " & StubsFolder & "/CMD.EXE /HDService/Bin/RoboRegRun.cmd").WaitForExit()
+        For Each script In {"RoboRegRun.cmd", "CreateUshares.CMD"}
+            Diagnostics.Process.Start("ln", "-sf " & StubsFolder & "/CMD.EXE /HDService/Bin/" & script).WaitForExit()
+        Next
 
     End Sub
 

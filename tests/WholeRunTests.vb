@@ -35,9 +35,9 @@ Public Class WholeRunTests
         Dim log = File.ReadAllLines(Path.Combine(work, "windows.log"))
 
         Assert.Equal({"diskpart: Select disk 1", "diskpart: convert gpt noerr", "diskpart: create part pri size=40000 noerr",
-                      "diskpart: FORMAT FS=NTFS LABEL=Temp_D QUICK", "diskpart: assign letter d noerr",
-                      "diskpart: Select disk 2", "diskpart: create part pri noerr", "diskpart: FORMAT FS=NTFS LABEL=Data QUICK", "diskpart: assign letter e noerr",
-                      "diskpart: Select disk 2", "diskpart: create part pri noerr", "diskpart: FORMAT FS=NTFS LABEL=Scratch QUICK", "diskpart: assign letter f noerr"},
+                      "diskpart: FORMAT FS=NTFS LABEL=""Temp_D"" QUICK", "diskpart: assign letter d noerr",
+                      "diskpart: Select disk 2", "diskpart: create part pri noerr", "diskpart: FORMAT FS=NTFS LABEL=""Data"" QUICK", "diskpart: assign letter e noerr",
+                      "diskpart: Select disk 2", "diskpart: create part pri noerr", "diskpart: FORMAT FS=NTFS LABEL=""Scratch"" QUICK", "diskpart: assign letter f noerr"},
                      log.Where(Function(line) line.StartsWith("diskpart: ")))
         Assert.Contains("wmic.exe pagefileset where name=""C:\\pagefile.sys"" set InitialSize=2048,MaximumSize=2048", log)
         Assert.Contains("wmic.exe pagefileset where name=""D:\\pagefile.sys"" set InitialSize=8192,MaximumSize=8192", log)
