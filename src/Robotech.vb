@@ -313,22 +313,21 @@ Public Class Robotech
     ''' </summary>
     Private Sub LetsGetPhysical()
 
-        Dim colItems As String
         Dim objWriter As New System.IO.StreamWriter("C:\HDService\Bin\SystemPhysical.TXT")
 
         objWriter.WriteLine("Select disk=system")
         objWriter.Close()
 
-        Dim Script1 As New Process()
+        Dim DiskpartScript As New Process()
         ' cmd.exe is needed for the > redirection, which sends diskpart's report to the .NUM file
         ' read below.
-        Dim XScript1 As New ProcessStartInfo("CMD.EXE", "/c diskpart.exe /s C:\HDService\Bin\SystemPhysical.TXT > C:\HDService\Bin\SystemPhysical.NUM")
-        Script1.StartInfo = XScript1
+        Dim XDiskpartScript As New ProcessStartInfo("CMD.EXE", "/c diskpart.exe /s C:\HDService\Bin\SystemPhysical.TXT > C:\HDService\Bin\SystemPhysical.NUM")
+        DiskpartScript.StartInfo = XDiskpartScript
 
-        Script1.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
-        Script1.Start()
+        DiskpartScript.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
+        DiskpartScript.Start()
 
-        Script1.WaitForExit()
+        DiskpartScript.WaitForExit()
 
         Kill("C:\HDService\Bin\SystemPhysical.TXT")
 
@@ -336,20 +335,19 @@ Public Class Robotech
         ' Mid from position 6 takes the one or two characters after a leading "Disk ". For
         ' example, "Disk 12 ..." gives "12" and "Disk 0 ..." gives "0". The last matching line
         ' wins, and with no match lbPD keeps "?".
-        Dim Neo As Object = File.OpenText("C:\HDService\Bin\SystemPhysical.NUM")
+        Dim DiskpartReport As Object = File.OpenText("C:\HDService\Bin\SystemPhysical.NUM")
 
-        Do While Neo.Peek <> -1
-            Dim Matrix As Object = Neo.ReadLine()
+        Do While DiskpartReport.Peek <> -1
+            Dim ReportLine As Object = DiskpartReport.ReadLine()
 
-            If InStr(Matrix, "Disk ", CompareMethod.Binary) Then
+            If InStr(ReportLine, "Disk ", CompareMethod.Binary) Then
 
-                colItems = Trim(Mid(Matrix, 6, 2))
-                lbPD.Text = colItems
+                lbPD.Text = Trim(Mid(ReportLine, 6, 2))
 
             End If
         Loop
 
-        Neo.Close()
+        DiskpartReport.Close()
 
         Kill("C:\HDService\Bin\SystemPhysical.NUM")
 
