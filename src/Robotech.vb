@@ -617,27 +617,28 @@ Public Class Robotech
     ''' </summary>
     Private Sub CreateDPscript()
 
-        Dim boolean4instr As Integer
+        Dim FirstDiskChangePending As Integer
         Dim DiskNum As Integer
-        Dim Num4LAB As Integer
+        Dim TargetDisk As Integer
 
-        Dim PDNlen As Integer
-        Dim C4i As String
+        Dim SchemeLength As Integer
+        Dim Scheme As String
 
         ' If LetsGetPhysical found no disk, lbPD still reads "?" and Val gives 0, so disk 0 is
         ' treated as the system disk.
         DiskNum = Val(lbPD.Text)
 
-        ' boolean4instr marks that the first disk change has not happened yet. It stays 0 when the
-        ' system disk is 0, which sends the first change down the increment branch to disk 1.
+        ' FirstDiskChangePending marks that the first disk change has not happened yet. It stays 0
+        ' when the system disk is 0, which sends the first change down the increment branch to
+        ' disk 1.
         If DiskNum <> 0 Then
-            boolean4instr = 1
+            FirstDiskChangePending = 1
         End If
 
-        Num4LAB = DiskNum
+        TargetDisk = DiskNum
 
-        PDNlen = Len(lbDS.Text)
-        C4i = lbDS.Text
+        SchemeLength = Len(lbDS.Text)
+        Scheme = lbDS.Text
 
         Dim objWriter As New System.IO.StreamWriter("C:\HDService\Bin\PartForLab.TXT")
 
@@ -647,18 +648,18 @@ Public Class Robotech
         ' Example with system disk 2 and scheme "C D E F": D goes on disk 0, E on disk 1, and F on
         ' disk 3, because disk 2 is skipped. Letters with no space between them share one disk,
         ' and letters written directly after C land on the system disk itself.
-        For I = 2 To PDNlen
+        For I = 2 To SchemeLength
 
-            If Mid(C4i, I, 1) <> " " Then
+            If Mid(Scheme, I, 1) <> " " Then
 
                 ' Characters other than D to L add nothing to the script and do not change the
                 ' disk.
-                Select Case Mid(C4i, I, 1)
+                Select Case Mid(Scheme, I, 1)
 
 
                     Case "D"
 
-                        objWriter.WriteLine("Select disk " & Trim(Str(Num4LAB)))
+                        objWriter.WriteLine("Select disk " & Trim(Str(TargetDisk)))
 
                         ' GPTDATAVOL controls conversion. "ALL" converts every disk given a volume
                         ' here, and a single letter converts only the disk holding that volume.
@@ -685,7 +686,7 @@ Public Class Robotech
 
                     Case "E"
 
-                        objWriter.WriteLine("Select disk " & Trim(Str(Num4LAB)))
+                        objWriter.WriteLine("Select disk " & Trim(Str(TargetDisk)))
 
                         If lbGPTDV.Text = "ALL" Or _
                             lbGPTDV.Text = "E" Then
@@ -706,7 +707,7 @@ Public Class Robotech
 
                     Case "F"
 
-                        objWriter.WriteLine("Select disk " & Trim(Str(Num4LAB)))
+                        objWriter.WriteLine("Select disk " & Trim(Str(TargetDisk)))
 
                         If lbGPTDV.Text = "ALL" Or _
                             lbGPTDV.Text = "F" Then
@@ -727,7 +728,7 @@ Public Class Robotech
 
                     Case "G"
 
-                        objWriter.WriteLine("Select disk " & Trim(Str(Num4LAB)))
+                        objWriter.WriteLine("Select disk " & Trim(Str(TargetDisk)))
 
                         If lbGPTDV.Text = "ALL" Or _
                             lbGPTDV.Text = "G" Then
@@ -748,7 +749,7 @@ Public Class Robotech
 
                     Case "H"
 
-                        objWriter.WriteLine("Select disk " & Trim(Str(Num4LAB)))
+                        objWriter.WriteLine("Select disk " & Trim(Str(TargetDisk)))
 
                         If lbGPTDV.Text = "ALL" Or _
                             lbGPTDV.Text = "H" Then
@@ -769,7 +770,7 @@ Public Class Robotech
 
                     Case "I"
 
-                        objWriter.WriteLine("Select disk " & Trim(Str(Num4LAB)))
+                        objWriter.WriteLine("Select disk " & Trim(Str(TargetDisk)))
 
                         If lbGPTDV.Text = "ALL" Or _
                             lbGPTDV.Text = "I" Then
@@ -790,7 +791,7 @@ Public Class Robotech
 
                     Case "J"
 
-                        objWriter.WriteLine("Select disk " & Trim(Str(Num4LAB)))
+                        objWriter.WriteLine("Select disk " & Trim(Str(TargetDisk)))
 
                         If lbGPTDV.Text = "ALL" Or _
                             lbGPTDV.Text = "J" Then
@@ -811,7 +812,7 @@ Public Class Robotech
 
                     Case "K"
 
-                        objWriter.WriteLine("Select disk " & Trim(Str(Num4LAB)))
+                        objWriter.WriteLine("Select disk " & Trim(Str(TargetDisk)))
 
                         If lbGPTDV.Text = "ALL" Or _
                             lbGPTDV.Text = "K" Then
@@ -832,7 +833,7 @@ Public Class Robotech
 
                     Case "L"
 
-                        objWriter.WriteLine("Select disk " & Trim(Str(Num4LAB)))
+                        objWriter.WriteLine("Select disk " & Trim(Str(TargetDisk)))
 
                         If lbGPTDV.Text = "ALL" Or _
                             lbGPTDV.Text = "L" Then
@@ -858,19 +859,19 @@ Public Class Robotech
 
             ' The first space selects disk 0, or disk 1 when the system disk is 0. Each later
             ' space steps up by one, so two spaces in a row leave one disk untouched.
-            If boolean4instr = 1 Then
+            If FirstDiskChangePending = 1 Then
 
-                boolean4instr = 0
+                FirstDiskChangePending = 0
                 If DiskNum <> 0 Then
-                    Num4LAB = 0
+                    TargetDisk = 0
                 Else
-                    Num4LAB = 1
+                    TargetDisk = 1
                 End If
 
             Else
 
-                Num4LAB = Num4LAB + 1
-                If Num4LAB = DiskNum Then Num4LAB = Num4LAB + 1
+                TargetDisk = TargetDisk + 1
+                If TargetDisk = DiskNum Then TargetDisk = TargetDisk + 1
 
             End If
 
@@ -885,13 +886,13 @@ Public Class Robotech
     ''' </summary>
     Private Sub ExecuteDPscript()
 
-        Dim CleanupScript As New Process()
-        Dim XCleanupScript As New ProcessStartInfo("CMD.EXE", "/c diskpart.exe /s C:\HDService\Bin\PartForLab.TXT")
+        Dim DiskpartScript As New Process()
+        Dim XDiskpartScript As New ProcessStartInfo("CMD.EXE", "/c diskpart.exe /s C:\HDService\Bin\PartForLab.TXT")
 
-        CleanupScript.StartInfo = XCleanupScript
-        CleanupScript.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
-        CleanupScript.Start()
-        CleanupScript.WaitForExit()
+        DiskpartScript.StartInfo = XDiskpartScript
+        DiskpartScript.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
+        DiskpartScript.Start()
+        DiskpartScript.WaitForExit()
 
         Kill("C:\HDService\Bin\PartForLab.TXT")
 
