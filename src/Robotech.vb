@@ -1083,13 +1083,13 @@ Public Class Robotech
             ' import.
             IO.File.Move("C:\HDService\Bin\HDstandREG.RBT", "C:\HDService\Bin\ROBOstandREG.REG")
 
-            Dim CleanupScript As New Process()
-            Dim XCleanupScript As New ProcessStartInfo("CMD.EXE", "/c reg import C:\HDService\Bin\ROBOstandREG.REG")
+            Dim RegImport As New Process()
+            Dim XRegImport As New ProcessStartInfo("CMD.EXE", "/c reg import C:\HDService\Bin\ROBOstandREG.REG")
 
-            CleanupScript.StartInfo = XCleanupScript
-            CleanupScript.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
-            CleanupScript.Start()
-            CleanupScript.WaitForExit()
+            RegImport.StartInfo = XRegImport
+            RegImport.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
+            RegImport.Start()
+            RegImport.WaitForExit()
 
             Kill("C:\HDService\Bin\ROBOstandREG.REG")
 
@@ -1125,43 +1125,37 @@ Public Class Robotech
     Private Sub KillRoboRegRun()
 
         On Error Resume Next
-        Dim CMDstuff As String
+        Dim RegLine As String
         Dim position As Integer
-        Dim before As String
-        Dim returnValue As String = ""
+        Dim UnattendValue As String = ""
 
-        Dim CleanupScript As New Process()
-        Dim XCleanupScript As New ProcessStartInfo("CMD.EXE", "/c reg query HKLM\SOFTWARE\Microsoft\Windows\CurrentVersion\Run > C:\HDService\Bin\RoboRegRun.TMP")
+        Dim RegQuery As New Process()
+        Dim XRegQuery As New ProcessStartInfo("CMD.EXE", "/c reg query HKLM\SOFTWARE\Microsoft\Windows\CurrentVersion\Run > C:\HDService\Bin\RoboRegRun.TMP")
 
-        CleanupScript.StartInfo = XCleanupScript
-        CleanupScript.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
-        CleanupScript.Start()
-        CleanupScript.WaitForExit()
-
-        returnValue = ""
-
+        RegQuery.StartInfo = XRegQuery
+        RegQuery.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
+        RegQuery.Start()
+        RegQuery.WaitForExit()
 
         Dim RegRead As Object = File.OpenText("C:\HDService\Bin\RoboRegRun.TMP")
 
         Do While RegRead.Peek <> -1
 
-            CMDstuff = UCase(RegRead.ReadLine)
-            position = InStr(CMDstuff, "UNATTEND", CompareMethod.Binary)
+            RegLine = UCase(RegRead.ReadLine)
+            position = InStr(RegLine, "UNATTEND", CompareMethod.Binary)
 
             If position <> 0 Then
-                returnValue = Mid(CMDstuff, position)
-                position = InStr(returnValue, " ", CompareMethod.Binary)
+                UnattendValue = Mid(RegLine, position)
+                position = InStr(UnattendValue, " ", CompareMethod.Binary)
                 If position <> 0 Then
-                    returnValue = Mid(returnValue, 1, position)
-                    Exit Do
-
-                Else : Exit Do
+                    UnattendValue = Mid(UnattendValue, 1, position)
                 End If
+                Exit Do
             End If
         Loop
-        RegRead.close()
+        RegRead.Close()
 
-        Call RegRunVar(returnValue)
+        Call RegRunVar(UnattendValue)
 
     End Sub
     Private Sub RegRunVar(ByVal robo As String)
@@ -1215,14 +1209,14 @@ Public Class Robotech
 
         Thread.Sleep(2000)
 
-        Dim RegDel As New Process()
-        Dim RegDelInfo As New ProcessStartInfo("CMD.EXE", "/c C:\HDService\Bin\ROBODone.CMD")
+        Dim RoboDoneScript As New Process()
+        Dim XRoboDoneScript As New ProcessStartInfo("CMD.EXE", "/c C:\HDService\Bin\ROBODone.CMD")
 
-        RegDel.StartInfo = RegDelInfo
-        RegDel.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
+        RoboDoneScript.StartInfo = XRoboDoneScript
+        RoboDoneScript.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
         ' The script starts without a wait so that this program can exit while it is still
         ' running.
-        RegDel.Start()
+        RoboDoneScript.Start()
 
     End Sub
 
