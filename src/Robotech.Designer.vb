@@ -41,7 +41,7 @@ Partial Class Robotech
         Me.lbUD1 = New System.Windows.Forms.Label()
         Me.LABud1 = New System.Windows.Forms.Label()
         Me.lbUS3 = New System.Windows.Forms.Label()
-        Me.LABus4 = New System.Windows.Forms.Label()
+        Me.LABus3 = New System.Windows.Forms.Label()
         Me.lbUS2 = New System.Windows.Forms.Label()
         Me.LABus2 = New System.Windows.Forms.Label()
         Me.lbUS1 = New System.Windows.Forms.Label()
@@ -149,7 +149,7 @@ Partial Class Robotech
         Me.FRAMEdebug.Controls.Add(Me.lbUD1)
         Me.FRAMEdebug.Controls.Add(Me.LABud1)
         Me.FRAMEdebug.Controls.Add(Me.lbUS3)
-        Me.FRAMEdebug.Controls.Add(Me.LABus4)
+        Me.FRAMEdebug.Controls.Add(Me.LABus3)
         Me.FRAMEdebug.Controls.Add(Me.lbUS2)
         Me.FRAMEdebug.Controls.Add(Me.LABus2)
         Me.FRAMEdebug.Controls.Add(Me.lbUS1)
@@ -353,14 +353,14 @@ Partial Class Robotech
         Me.lbUS3.Size = New System.Drawing.Size(133, 15)
         Me.lbUS3.TabIndex = 59
         '
-        'LABus4
+        'LABus3
         '
-        Me.LABus4.Location = New System.Drawing.Point(10, 603)
-        Me.LABus4.Name = "LABus4"
-        Me.LABus4.RightToLeft = System.Windows.Forms.RightToLeft.Yes
-        Me.LABus4.Size = New System.Drawing.Size(49, 15)
-        Me.LABus4.TabIndex = 58
-        Me.LABus4.Text = "uShare3"
+        Me.LABus3.Location = New System.Drawing.Point(10, 603)
+        Me.LABus3.Name = "LABus3"
+        Me.LABus3.RightToLeft = System.Windows.Forms.RightToLeft.Yes
+        Me.LABus3.Size = New System.Drawing.Size(49, 15)
+        Me.LABus3.TabIndex = 58
+        Me.LABus3.Text = "uShare3"
         '
         'lbUS2
         '
@@ -1021,7 +1021,7 @@ Partial Class Robotech
     Friend WithEvents lbUD1 As System.Windows.Forms.Label
     Friend WithEvents LABud1 As System.Windows.Forms.Label
     Friend WithEvents lbUS3 As System.Windows.Forms.Label
-    Friend WithEvents LABus4 As System.Windows.Forms.Label
+    Friend WithEvents LABus3 As System.Windows.Forms.Label
     Friend WithEvents lbUS2 As System.Windows.Forms.Label
     Friend WithEvents LABus2 As System.Windows.Forms.Label
     Friend WithEvents lbUS1 As System.Windows.Forms.Label
