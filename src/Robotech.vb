@@ -53,7 +53,7 @@ Public Class Robotech
     Private Sub waitaspell()
 
         PBARstatus.Value = 0
-        For t As Integer = 1 To 150
+        For t As Integer = 1 To PBARstatus.Maximum
 
             If t = 30 Then LABstatus.Text = "RoboTech is waiting for disk filesystems to stabilize..."
             PBARstatus.PerformStep()
@@ -88,10 +88,7 @@ Public Class Robotech
         ' them.
         For DriveLetter = 99 To 119
 
-            Dim DiskLetter As Object
-            DiskLetter = LogicalDriveExists(Chr(DriveLetter))
-
-            If DiskLetter = True Then
+            If LogicalDriveExists(Chr(DriveLetter)) Then
 
                 DrvFsPath = Chr(DriveLetter) & ":"
                 If File.Exists(DrvFsPath & "\Sources\Boot.WIM") And _
@@ -1202,7 +1199,7 @@ Public Class Robotech
     End Sub
     Private Sub EXERoboDoneCMD()
 
-        PBARstatus.Value = 150
+        PBARstatus.Value = PBARstatus.Maximum
         LABstatus.Text = "About to Log off of Windows.  After logging back in, RoboTechToo will finalize the deployment."
 
         Me.Refresh()
