@@ -220,7 +220,7 @@ Public Class Robotech
                 position = InStr(line, "=", CompareMethod.Binary)
                 value = Trim(Mid(line, position + 1))
 
-                before = UCase(Trim(line.substring(0, position - 1)))
+                before = UCase(Trim(line.Substring(0, position - 1)))
 
                 Select Case before
 
@@ -1155,14 +1155,13 @@ Public Class Robotech
         Call RegRunVar(UnattendValue)
 
     End Sub
-    Private Sub RegRunVar(ByVal robo As String)
+    Private Sub RegRunVar(ByVal valueName As String)
 
         Dim objWriter As New IO.StreamWriter("C:\HDService\Bin\RoboRegRun.VAR")
-        objWriter.writeline(robo)
+        objWriter.WriteLine(valueName)
         objWriter.Close()
 
-        Dim file2exe As String = "C:\HDService\Bin\RoboRegRun.cmd"
-        Call CreateRoboRegRunDeletionCMD(file2exe)
+        Call CreateRoboRegRunDeletionCMD("C:\HDService\Bin\RoboRegRun.cmd")
 
     End Sub
     Private Sub CreateRoboRegRunDeletionCMD(ByVal file2exe As String)
